@@ -1,0 +1,47 @@
+' Runs OblaLin as the host does, on the transfers of testdata.sql.
+Imports DevExpress.XtraReports.UI
+Imports Fennoren.Shopaid.Interfaces
+Imports Fennoren.TO.Transaction
+Imports Xunit
+
+Public Class OblaLinTests
+    Private Shared Function CreatePrint(ByVal fromStore As Integer, ByVal toStore As Integer, Optional ByVal number As Integer = 1) As XtraReport
+        Dim print As ITOPrint = New OblaLin()
+        print.StoreCode = fromStore
+        print.ToStoreCode = toStore
+        print.TransactionDate = New Date(2026, 12, 1)
+        print.TransactionSeries = "TT"
+        print.TransactionNumber = number
+        print.Type = "Transfer Out"
+        Return CType(print.CreatePrint(), XtraReport)
+    End Function
+
+    Private Shared Function Label(ByVal report As XtraReport, ByVal name As String) As String
+        Return report.Bands.SelectMany(Function(b) b.Controls).First(Function(c) c.Name = name).Text
+    End Function
+
+    <Fact>
+    Public Sub CreatePrintFillsTheCopyFromTheTransferAndItsStores()
+        Dim report As XtraReport = CreatePrint(9001, 9011)
+        Assert.Equal("Test Sender" & vbCrLf & "Test header message" & vbCrLf & "1 Hill Road Floor 2" & vbCrLf & "Phone : 020-111" & vbCrLf &
+                     "GST Number : GSTSEND" & vbCrLf & vbCrLf & "Transfer Out" & vbCrLf, Label(report, "lblHeader"))
+        Assert.Equal("TT1", Label(report, "lblTONo"))
+        Assert.Equal(" Date : 01/12/2026", Label(report, "lblTODate"))
+        Assert.Equal("Dest Full", Label(report, "lblToStore"))
+        Assert.Equal("A1 A2 A3", Label(report, "lblStrAddress"))
+        Assert.Equal("GST Number : GSTDEST", Label(report, "lblGSTNumber"))
+        Assert.Equal("Rupees One Hundred Thirty One and Fifty Paise Only", Label(report, "lblMRPValue"))
+        Assert.Equal("Remarks : Test remarks", Label(report, "lblRemarks"))
+        Assert.Equal("Test footer", Label(report, "lblGreetings"))
+    End Sub
+
+    <Fact>
+    Public Sub PrintShowsEachLineAtQuantityTimesRateAndTheTotals()
+        Dim stream As New IO.MemoryStream()
+        CreatePrint(9001, 9011).ExportToText(stream)
+        Dim lines() As String = Text.Encoding.UTF8.GetString(stream.ToArray()).Split({vbCrLf, vbLf}, StringSplitOptions.None)
+        Assert.Contains("ALT1 | B1 | Tea | 0902 | 2 | 50.00 | 100.00", lines)
+        Assert.Contains("ALT2 | B2 | Sugar | 1701 | 3 | 10.50 | 31.50", lines)
+        Assert.Contains("Total | 5 |  | 131.50", lines)
+    End Sub
+End Class
