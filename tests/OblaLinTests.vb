@@ -44,4 +44,44 @@ Public Class OblaLinTests
         Assert.Contains("ALT2 | B2 | Sugar | 1701 | 3 | 10.50 | 31.50", lines)
         Assert.Contains("Total | 5 |  | 131.50", lines)
     End Sub
+
+    <Fact>
+    Public Sub CancelledTransferAddsCancelledAfterTheType()
+        Assert.EndsWith(vbCrLf & "Transfer Out-Cancelled" & vbCrLf, Label(CreatePrint(9001, 9011, 2), "lblHeader"))
+    End Sub
+
+    <Fact>
+    Public Sub UnknownSendingStoreThrows()
+        Dim ex As ApplicationException = Assert.Throws(Of ApplicationException)(Function() CreatePrint(9099, 9011))
+        Assert.EndsWith("-ssp_GetStoreDetails4PrintOut", ex.Message)
+    End Sub
+
+    <Theory>
+    <InlineData(9011, "Pune - 411002")>
+    <InlineData(9012, "Pune")>
+    <InlineData(9013, "Pune")>
+    <InlineData(9014, "Pune")>
+    <InlineData(9015, "411003")>
+    <InlineData(9016, "411004")>
+    <InlineData(9017, "")>
+    <InlineData(9018, "")>
+    Public Sub CityLineOfTheDestination(ByVal toStore As Integer, ByVal expected As String)
+        Assert.Equal(expected, Label(CreatePrint(9001, toStore), "lblCityNPinCode"))
+    End Sub
+
+    <Theory>
+    <InlineData(9001, "Test Sender")>
+    <InlineData(9002, "Second Sender")>
+    <InlineData(9003, "Own Brand")>
+    Public Sub BrandNameFallsBackToTheStoreName(ByVal fromStore As Integer, ByVal expected As String)
+        Assert.StartsWith(expected & vbCrLf, Label(CreatePrint(fromStore, 9011), "lblHeader"))
+    End Sub
+
+    <Theory>
+    <InlineData(9011, "Maharashtra & 27")>
+    <InlineData(9012, "")>
+    <InlineData(9013, "")>
+    Public Sub PlaceOfSupplyNeedsAStateCode(ByVal toStore As Integer, ByVal expected As String)
+        Assert.Equal(expected, Label(CreatePrint(9001, toStore), "lblPlaceOfSupply"))
+    End Sub
 End Class
