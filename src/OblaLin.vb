@@ -48,11 +48,11 @@ Public Class OblaLin
 
             Dim DsReceiptDetailsHeader As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetTransferOutCopyHeader4Print(dbConnection, SearchCriteria2, strPrecision, strQtyPrecision)
 
-            SearchCriteria2.Add("ToDate", Print_TransactionDate)
-            SearchCriteria2.Add("ToNumber", Print_TransactionNumber)
-            SearchCriteria2.Add("ToStore", Print_ToStoreCode)
-            SearchCriteria2.Add("FromStore", Print_StoreCode)
-            SearchCriteria2.Add("ToSeries", Print_TransactionSeries)
+            SearchCriteria2("ToDate") = Print_TransactionDate
+            SearchCriteria2("ToNumber") = Print_TransactionNumber
+            SearchCriteria2("ToStore") = Print_ToStoreCode
+            SearchCriteria2("FromStore") = Print_StoreCode
+            SearchCriteria2("ToSeries") = Print_TransactionSeries
 
             Dim DsReceiptDetailsDetail As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetTransferOutCopyDetail4Print(dbConnection, SearchCriteria2, strPrecision, strQtyPrecision, "")
 
@@ -239,7 +239,7 @@ Public Class OblaLin
         Catch ex As Exception
             Throw ex
         Finally
-            If dbConnection.State <> ConnectionState.Closed Then
+            If dbConnection IsNot Nothing AndAlso dbConnection.State <> ConnectionState.Closed Then
                 dbConnection.Close()
             End If
         End Try

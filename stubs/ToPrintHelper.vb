@@ -15,7 +15,7 @@ Namespace Fennoren.Web.Util4TOPrint
         End Function
 
         ' <TransferOutCopy><TransferOut .../></TransferOutCopy> for the transfer that the criteria
-        ' name. The criteria are emptied once read, so that the caller can add them again.
+        ' name.
         Public Shared Function GetTransferOutCopyHeader4Print(ByVal connection As IDbConnection, ByVal criteria As Hashtable, ByVal precision As String, ByVal qtyPrecision As String) As String
             Dim header As Object = Helper.NewCommand(connection,
                 "SELECT xmlelement(name ""TransferOutCopy"", xmlelement(name ""TransferOut"", xmlattributes(" &
@@ -24,7 +24,6 @@ Namespace Fennoren.Web.Util4TOPrint
                 "t.netquantity AS ""NetQuantity"", t.remarks AS ""Remarks"")))::text " &
                 "FROM transferout t JOIN store f ON f.storecode = t.fromstore JOIN store d ON d.storecode = t.tostore" & TransferKey,
                 KeyValues(criteria)).ExecuteScalar()
-            criteria.Clear()
             Return Convert.ToString(header)
         End Function
 
