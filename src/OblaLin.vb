@@ -162,7 +162,7 @@ Public Class OblaLin
                 ' Quantities are written back as absolute values, so the printed Quantity cell and
                 ' the total below both use positive figures. For example, -3 at rate 25 prints 3
                 ' and adds 75.
-                row("Quantity") = Math.Abs(CDbl(row("Quantity")))
+                row("Quantity") = Math.Abs(Val(row("Quantity"))).ToString(Globalization.CultureInfo.InvariantCulture)
                 ' The value in words is the sum of quantity times rate over every line. Lines of 2
                 ' x 50 and 3 x 10 give 130. Val returns 0 for text that is not numeric, so such a
                 ' line adds nothing.

@@ -231,6 +231,7 @@ Namespace DevExpress.XtraReports.UI
         Public Property PaperKind As PaperKind
         Public Property Version As String
         Public Property Visible As Boolean
+        Public Event BeforePrint As PrintEventHandler
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -238,9 +239,10 @@ Namespace DevExpress.XtraReports.UI
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        ' Writes the bands in print order; the detail band once for each row of the data
-        ' source's table named by DataMember.
+        ' Raises BeforePrint, then writes the bands in print order; the detail band once for each
+        ' row of the data source's table named by DataMember.
         Public Sub ExportToText(ByVal stream As IO.Stream)
+            RaiseEvent BeforePrint(Me, New PrintEventArgs())
             Dim writer As New IO.StreamWriter(stream)
             Dim rows As DataRowCollection = CType(DataSource, DataSet).Tables(DataMember).Rows
             For Each kind As Type In {GetType(ReportHeaderBand), GetType(PageHeaderBand), GetType(GroupHeaderBand), GetType(DetailBand), GetType(GroupFooterBand), GetType(ReportFooterBand), GetType(PageFooterBand)}

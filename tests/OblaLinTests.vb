@@ -30,19 +30,31 @@ Public Class OblaLinTests
         Assert.Equal("Dest Full", Label(report, "lblToStore"))
         Assert.Equal("A1 A2 A3", Label(report, "lblStrAddress"))
         Assert.Equal("GST Number : GSTDEST", Label(report, "lblGSTNumber"))
-        Assert.Equal("Rupees One Hundred Thirty One and Fifty Paise Only", Label(report, "lblMRPValue"))
+        Assert.Equal("Rupees One Hundred Fifty Six and Fifty Paise Only", Label(report, "lblMRPValue"))
         Assert.Equal("Remarks : Test remarks", Label(report, "lblRemarks"))
         Assert.Equal("Test footer", Label(report, "lblGreetings"))
     End Sub
 
-    <Fact>
-    Public Sub PrintShowsEachLineAtQuantityTimesRateAndTheTotals()
-        Dim stream As New IO.MemoryStream()
-        CreatePrint(9001, 9011).ExportToText(stream)
-        Dim lines() As String = Text.Encoding.UTF8.GetString(stream.ToArray()).Split({vbCrLf, vbLf}, StringSplitOptions.None)
-        Assert.Contains("ALT1 | B1 | Tea | 0902 | 2 | 50.00 | 100.00", lines)
-        Assert.Contains("ALT2 | B2 | Sugar | 1701 | 3 | 10.50 | 31.50", lines)
-        Assert.Contains("Total | 5 |  | 131.50", lines)
+    ' Printed twice, on a machine whose decimal mark is a point and on one where it is a comma.
+    <Theory>
+    <InlineData("en-IN", "125.00", "31.50", "156.50")>
+    <InlineData("de-DE", "125,00", "31,50", "156,50")>
+    Public Sub PrintShowsEachLineAtQuantityTimesRateAndTheTotals(ByVal culture As String, ByVal amount1 As String, ByVal amount2 As String, ByVal total As String)
+        Dim machineCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+        Try
+            Dim report As XtraReport = CreatePrint(9001, 9011)
+            For Each print As Integer In {1, 2}
+                Dim stream As New IO.MemoryStream()
+                report.ExportToText(stream)
+                Dim lines() As String = Text.Encoding.UTF8.GetString(stream.ToArray()).Split({vbCrLf, vbLf}, StringSplitOptions.None)
+                Assert.Contains("ALT1 | B1 | Tea | 0902 | 2.5 | 50.00 | " & amount1, lines)
+                Assert.Contains("ALT2 | B2 | Sugar | 1701 | 3 | 10.50 | " & amount2, lines)
+                Assert.Contains("Total | 5.5 |  | " & total, lines)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = machineCulture
+        End Try
     End Sub
 
     <Fact>

@@ -19,13 +19,13 @@ INSERT INTO store (storecode, storename, storebrandname, address1, address2, add
 INSERT INTO storeoption VALUES (9001, 'TOutFooterMsg', 'Test footer'), (9001, 'BillHeaderMessage1', 'Test header message');
 
 INSERT INTO transferout VALUES
-    (9001, 9011, '2026-12-01', 'TT', 1, 0, 5, 'Test remarks'),
+    (9001, 9011, '2026-12-01', 'TT', 1, 0, 5.5, 'Test remarks'),
     (9001, 9011, '2026-12-01', 'TT', 2, 1, 1, '');
 INSERT INTO transferout (fromstore, tostore, todate, toseries, tonumber)
     SELECT 9001, storecode, date '2026-12-01', 'TT', 1 FROM store WHERE storecode BETWEEN 9012 AND 9018
     UNION ALL SELECT storecode, 9011, date '2026-12-01', 'TT', 1 FROM store WHERE storecode IN (9002, 9003);
 INSERT INTO transferoutline VALUES
-    (9001, 9011, '2026-12-01', 'TT', 1, 'ALT1', 'B1', 'Tea', '0902', -2, 50.00),
+    (9001, 9011, '2026-12-01', 'TT', 1, 'ALT1', 'B1', 'Tea', '0902', -2.5, 50.00),
     (9001, 9011, '2026-12-01', 'TT', 1, 'ALT2', 'B2', 'Sugar', '1701', 3, 10.50);
 INSERT INTO transferoutline (fromstore, tostore, todate, toseries, tonumber, quantity, rate)
     SELECT fromstore, tostore, todate, toseries, tonumber, -1, 1 FROM transferout
