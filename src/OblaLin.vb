@@ -226,6 +226,8 @@ Public Class OblaLin
 
             If GSTTin <> "" Then
                 report.lblGSTNumber.Text = Trim("GST Number : " & GSTTin)
+            Else
+                report.lblGSTNumber.Text = ""
             End If
             nVal = Web.Help.Helper.AmountInWords(I)
             report.lblMRPValue.Text = nVal

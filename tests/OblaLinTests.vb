@@ -30,6 +30,7 @@ Public Class OblaLinTests
         Assert.Equal("Dest Full", Label(report, "lblToStore"))
         Assert.Equal("A1 A2 A3", Label(report, "lblStrAddress"))
         Assert.Equal("GST Number : GSTDEST", Label(report, "lblGSTNumber"))
+        Assert.Equal("", Label(CreatePrint(9001, 9012), "lblGSTNumber"))
         Assert.Equal("Rupees One Hundred Fifty Six and Fifty Paise Only", Label(report, "lblMRPValue"))
         Assert.Equal("Remarks : Test remarks", Label(report, "lblRemarks"))
         Assert.Equal("Test footer", Label(report, "lblGreetings"))
