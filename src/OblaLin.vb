@@ -25,7 +25,7 @@ Public Class OblaLin
     Public Function CreatePrint() As Object Implements ITOPrint.CreatePrint
         Dim dbConnection As IDbConnection
         Dim strPrecision As String
-        Dim nVal As String
+        Dim strAmountInWords As String
         Dim strQtyPrecision As String
         Try
             dbConnection = Fennoren.Web.Help.Helper.GetConnection
@@ -39,22 +39,22 @@ Public Class OblaLin
             Dim toNumber As String = Print_TransactionSeries & Print_TransactionNumber
             Dim FromStore As String = Print_StoreCode
 
-            Dim SearchCriteria2 As New Hashtable
-            SearchCriteria2.Add("ToDate", Print_TransactionDate)
-            SearchCriteria2.Add("ToNumber", Print_TransactionNumber)
-            SearchCriteria2.Add("ToStore", Print_ToStoreCode)
-            SearchCriteria2.Add("FromStore", Print_StoreCode)
-            SearchCriteria2.Add("ToSeries", Print_TransactionSeries)
+            Dim SearchCriteria As New Hashtable
+            SearchCriteria.Add("ToDate", Print_TransactionDate)
+            SearchCriteria.Add("ToNumber", Print_TransactionNumber)
+            SearchCriteria.Add("ToStore", Print_ToStoreCode)
+            SearchCriteria.Add("FromStore", Print_StoreCode)
+            SearchCriteria.Add("ToSeries", Print_TransactionSeries)
 
-            Dim DsReceiptDetailsHeader As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetTransferOutCopyHeader4Print(dbConnection, SearchCriteria2, strPrecision, strQtyPrecision)
+            Dim strTOCopyHeader As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetTransferOutCopyHeader4Print(dbConnection, SearchCriteria, strPrecision, strQtyPrecision)
 
-            SearchCriteria2("ToDate") = Print_TransactionDate
-            SearchCriteria2("ToNumber") = Print_TransactionNumber
-            SearchCriteria2("ToStore") = Print_ToStoreCode
-            SearchCriteria2("FromStore") = Print_StoreCode
-            SearchCriteria2("ToSeries") = Print_TransactionSeries
+            SearchCriteria("ToDate") = Print_TransactionDate
+            SearchCriteria("ToNumber") = Print_TransactionNumber
+            SearchCriteria("ToStore") = Print_ToStoreCode
+            SearchCriteria("FromStore") = Print_StoreCode
+            SearchCriteria("ToSeries") = Print_TransactionSeries
 
-            Dim DsReceiptDetailsDetail As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetTransferOutCopyDetail4Print(dbConnection, SearchCriteria2, strPrecision, strQtyPrecision, "")
+            Dim strTOCopyDetail As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetTransferOutCopyDetail4Print(dbConnection, SearchCriteria, strPrecision, strQtyPrecision, "")
 
             '------ store details ----------
 
@@ -68,23 +68,23 @@ Public Class OblaLin
                 Throw New ApplicationException(strResult & "-" & "ssp_GetStoreDetails4PrintOut")
             End If
 
-            Dim SN1 As XmlNode = doc.SelectSingleNode("//StoreDetails/Store")
-            Dim StrAdd1 As String = SN1.Attributes("Address1").Value
-            Dim StrAdd2 As String = SN1.Attributes("Address2").Value
-            Dim StrAdd3 As String = SN1.Attributes("Address3").Value
-            Dim StrPhone As String = SN1.Attributes("LandLine").Value
+            Dim nodeStore As XmlNode = doc.SelectSingleNode("//StoreDetails/Store")
+            Dim StrAdd1 As String = nodeStore.Attributes("Address1").Value
+            Dim StrAdd2 As String = nodeStore.Attributes("Address2").Value
+            Dim StrAdd3 As String = nodeStore.Attributes("Address3").Value
+            Dim StrPhone As String = nodeStore.Attributes("LandLine").Value
             Dim strStoreBrandName As String
             ' The store name stands in when the brand name is empty or is the literal text "Null".
-            If SN1.Attributes("StoreBrandName").Value = "" Or SN1.Attributes("StoreBrandName").Value = "Null" Then
-                strStoreBrandName = SN1.Attributes("StoreName").Value
+            If nodeStore.Attributes("StoreBrandName").Value = "" Or nodeStore.Attributes("StoreBrandName").Value = "Null" Then
+                strStoreBrandName = nodeStore.Attributes("StoreName").Value
             Else
-                strStoreBrandName = SN1.Attributes("StoreBrandName").Value
+                strStoreBrandName = nodeStore.Attributes("StoreBrandName").Value
             End If
             ' Precision comes from the sending store's record. It later feeds the report's
             ' Precision parameter.
-            strPrecision = Web.Help.Helper.GetPrecision4FormatFnc(SN1.Attributes("Precision").Value)
+            strPrecision = Web.Help.Helper.GetPrecision4FormatFnc(nodeStore.Attributes("Precision").Value)
             strQtyPrecision = Web.Help.Helper.GetPrecision4XtraReportQty(dbConnection, False, Print_StoreCode, False, Nothing, False, Nothing)
-            Dim StoreName As String = SN1.Attributes("StoreName").Value
+            Dim StoreName As String = nodeStore.Attributes("StoreName").Value
 
             '---------------------- for toStoreAddress ---------------------
 
@@ -96,15 +96,15 @@ Public Class OblaLin
                 Throw New ApplicationException(strResultToStorePrint & "-" & "ssp_GetStoreDetails4PrintOut")
             End If
             ' Only the destination's name, address, city and pincode are used from this record.
-            Dim SN2 As XmlNode = doctoStore.SelectSingleNode("//StoreDetails/Store")
-            Dim StrtoAdd1 As String = SN2.Attributes("Address1").Value
-            Dim StrtoAdd2 As String = SN2.Attributes("Address2").Value
-            Dim StrtoAdd3 As String = SN2.Attributes("Address3").Value
-            Dim TostoreName As String = SN2.Attributes("StoreName").Value
+            Dim nodeToStore As XmlNode = doctoStore.SelectSingleNode("//StoreDetails/Store")
+            Dim StrtoAdd1 As String = nodeToStore.Attributes("Address1").Value
+            Dim StrtoAdd2 As String = nodeToStore.Attributes("Address2").Value
+            Dim StrtoAdd3 As String = nodeToStore.Attributes("Address3").Value
+            Dim TostoreName As String = nodeToStore.Attributes("StoreName").Value
             ''--------------------------- GST ------------------------
             Dim nodeDocTOCopyHeader As XmlNode
             Dim docTOCopyHeader As New XmlDocument
-            docTOCopyHeader.LoadXml(DsReceiptDetailsHeader)
+            docTOCopyHeader.LoadXml(strTOCopyHeader)
             nodeDocTOCopyHeader = docTOCopyHeader.DocumentElement.SelectSingleNode("//TransferOutCopy/TransferOut")
             ' There are two GST numbers. StoreGSTIN goes into the page header. GSTTINNumber is
             ' printed on its own label, and only when it is non-empty.
@@ -126,12 +126,12 @@ Public Class OblaLin
 
             '------------------Header for Bill page-----------------------------------------'
 
-            Dim tempStr2 As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetBillHeaderMessage1(Print_StoreCode, dbConnection)
+            Dim strBillHeaderMessage As String = Fennoren.Web.Util4TOPrint.ToPrintHelper.GetBillHeaderMessage1(Print_StoreCode, dbConnection)
 
             ' The header block runs in this order: brand name, bill header message, address,
             ' phone, and the store's GST number. Trim drops the leading and trailing spaces left
             ' when address parts are empty.
-            Dim finalStrForBill As String = strStoreBrandName + vbCrLf + tempStr2 + vbCrLf + _
+            Dim finalStrForBill As String = strStoreBrandName + vbCrLf + strBillHeaderMessage + vbCrLf + _
                                             Trim(StrAdd1 + " " + StrAdd2 + " " + StrAdd3) + vbCrLf + _
                                             Trim("Phone : " + StrPhone) + vbCrLf + _
                                             Trim("GST Number : " + StoreGstin)
@@ -150,15 +150,15 @@ Public Class OblaLin
             report.lblTODate.Text = " " + "Date : " + nodeDocTOCopyHeader.Attributes("TransferOutDate").Value
             report.lblToStore.Text = TostoreName
 
-            Dim DsReceiptDetails As New DataSet("ProductDetail")
-            Dim StringDsReceiptDetails As New System.IO.StringReader(DsReceiptDetailsDetail)
-            DsReceiptDetails.ReadXml(StringDsReceiptDetails)
+            Dim DsTOCopyDetail As New DataSet("ProductDetail")
+            Dim readerTOCopyDetail As New System.IO.StringReader(strTOCopyDetail)
+            DsTOCopyDetail.ReadXml(readerTOCopyDetail)
 
-            report.DataSource = DsReceiptDetails
+            report.DataSource = DsTOCopyDetail
             '---------------------------------------
-            Dim I As Double
-            I = 0
-            For Each row As DataRow In DsReceiptDetails.Tables(0).Rows
+            Dim dblTotalValue As Double
+            dblTotalValue = 0
+            For Each row As DataRow In DsTOCopyDetail.Tables(0).Rows
                 ' Quantities are written back as absolute values, so the printed Quantity cell and
                 ' the total below both use positive figures. For example, -3 at rate 25 prints 3
                 ' and adds 75.
@@ -166,19 +166,19 @@ Public Class OblaLin
                 ' The value in words is the sum of quantity times rate over every line. Lines of 2
                 ' x 50 and 3 x 10 give 130. Val returns 0 for text that is not numeric, so such a
                 ' line adds nothing.
-                I = I + (Val(row("Quantity")) * Val(row("Rate")))
+                dblTotalValue = dblTotalValue + (Val(row("Quantity")) * Val(row("Rate")))
 
             Next
             '-----------------------------------------*
             report.DataMember = "ProductDetail"
             ' These binding paths need the detail XML to load into a table named ProductDetail.
             ' Otherwise the cells stay empty or the binding fails.
-            report.cellEANCode.DataBindings.Add("Text", DsReceiptDetails, "ProductDetail.BatchDescription")
-            report.cellPName.DataBindings.Add("Text", DsReceiptDetails, "ProductDetail.ProductName")
-            report.cellHSNCode.DataBindings.Add("Text", DsReceiptDetails, "ProductDetail.HSNCode")
-            report.cellAltCode.DataBindings.Add("Text", DsReceiptDetails, "ProductDetail.AlternateProductCodes")
-            report.cellQty.DataBindings.Add("Text", DsReceiptDetails, "ProductDetail.Quantity")
-            report.cellRate.DataBindings.Add("Text", DsReceiptDetails, "ProductDetail.Rate")
+            report.cellEANCode.DataBindings.Add("Text", DsTOCopyDetail, "ProductDetail.BatchDescription")
+            report.cellPName.DataBindings.Add("Text", DsTOCopyDetail, "ProductDetail.ProductName")
+            report.cellHSNCode.DataBindings.Add("Text", DsTOCopyDetail, "ProductDetail.HSNCode")
+            report.cellAltCode.DataBindings.Add("Text", DsTOCopyDetail, "ProductDetail.AlternateProductCodes")
+            report.cellQty.DataBindings.Add("Text", DsTOCopyDetail, "ProductDetail.Quantity")
+            report.cellRate.DataBindings.Add("Text", DsTOCopyDetail, "ProductDetail.Rate")
             report.Parameters("Precision").Value = strPrecision
 
             ' The total quantity is taken from the header's NetQuantity, not summed from the
@@ -190,21 +190,21 @@ Public Class OblaLin
             ' The rules for the city line are as follows. With a city and a pincode it reads "City
             ' - Pincode". A pincode that is empty, "0" or absent leaves only the city. With no
             ' city, only a valid pincode is shown. With neither, the label is blank.
-            If Not SN2.Attributes("CityName") Is Nothing Then
-                If SN2.Attributes("CityName").Value <> "" Then
-                    If Not SN2.Attributes("Pincode") Is Nothing Then
-                        If SN2.Attributes("Pincode").Value <> "" AndAlso SN2.Attributes("Pincode").Value <> "0" Then
-                            report.lblCityNPinCode.Text = SN2.Attributes("CityName").Value & " - " & SN2.Attributes("Pincode").Value
+            If Not nodeToStore.Attributes("CityName") Is Nothing Then
+                If nodeToStore.Attributes("CityName").Value <> "" Then
+                    If Not nodeToStore.Attributes("Pincode") Is Nothing Then
+                        If nodeToStore.Attributes("Pincode").Value <> "" AndAlso nodeToStore.Attributes("Pincode").Value <> "0" Then
+                            report.lblCityNPinCode.Text = nodeToStore.Attributes("CityName").Value & " - " & nodeToStore.Attributes("Pincode").Value
                         Else
-                            report.lblCityNPinCode.Text = SN2.Attributes("CityName").Value
+                            report.lblCityNPinCode.Text = nodeToStore.Attributes("CityName").Value
                         End If
                     Else
-                        report.lblCityNPinCode.Text = SN2.Attributes("CityName").Value
+                        report.lblCityNPinCode.Text = nodeToStore.Attributes("CityName").Value
                     End If
                 Else
-                    If Not SN2.Attributes("Pincode") Is Nothing Then
-                        If SN2.Attributes("Pincode").Value <> "" AndAlso SN2.Attributes("Pincode").Value <> "0" Then
-                            report.lblCityNPinCode.Text = SN2.Attributes("Pincode").Value
+                    If Not nodeToStore.Attributes("Pincode") Is Nothing Then
+                        If nodeToStore.Attributes("Pincode").Value <> "" AndAlso nodeToStore.Attributes("Pincode").Value <> "0" Then
+                            report.lblCityNPinCode.Text = nodeToStore.Attributes("Pincode").Value
                         Else
                             report.lblCityNPinCode.Text = ""
                         End If
@@ -213,9 +213,9 @@ Public Class OblaLin
                     End If
                 End If
             Else
-                If Not SN2.Attributes("Pincode") Is Nothing Then
-                    If SN2.Attributes("Pincode").Value <> "" AndAlso SN2.Attributes("Pincode").Value <> "0" Then
-                        report.lblCityNPinCode.Text = SN2.Attributes("Pincode").Value
+                If Not nodeToStore.Attributes("Pincode") Is Nothing Then
+                    If nodeToStore.Attributes("Pincode").Value <> "" AndAlso nodeToStore.Attributes("Pincode").Value <> "0" Then
+                        report.lblCityNPinCode.Text = nodeToStore.Attributes("Pincode").Value
                     Else
                         report.lblCityNPinCode.Text = ""
                     End If
@@ -229,8 +229,8 @@ Public Class OblaLin
             Else
                 report.lblGSTNumber.Text = ""
             End If
-            nVal = Web.Help.Helper.AmountInWords(I)
-            report.lblMRPValue.Text = nVal
+            strAmountInWords = Web.Help.Helper.AmountInWords(dblTotalValue)
+            report.lblMRPValue.Text = strAmountInWords
             report.lblStatus.Text = "Goods received in good condition"
             report.lblSign.Text = "Signature & Seal"
             report.lblRemarks.Text = "Remarks : " & nodeDocTOCopyHeader.Attributes("Remarks").Value
