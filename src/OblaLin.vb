@@ -37,7 +37,6 @@ Public Class OblaLin
             ' The printed number is the series text followed by the number. Series "TO" and number
             ' 45 give "TO45".
             Dim toNumber As String = Print_TransactionSeries & Print_TransactionNumber
-            Dim FromStore As String = Print_StoreCode
 
             Dim SearchCriteria As New Hashtable
             SearchCriteria.Add("ToDate", Print_TransactionDate)
@@ -147,7 +146,7 @@ Public Class OblaLin
             End If
 
             report.lblTONo.Text = toNumber
-            report.lblTODate.Text = " " + "Date : " + nodeDocTOCopyHeader.Attributes("TransferOutDate").Value
+            report.lblTODate.Text = " Date : " + nodeDocTOCopyHeader.Attributes("TransferOutDate").Value
             report.lblToStore.Text = TostoreName
 
             Dim DsTOCopyDetail As New DataSet("ProductDetail")
